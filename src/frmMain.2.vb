@@ -44,7 +44,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OpenFPEFileToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OpenFPEFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenFPEFileToolStripMenuItem.Click
         TabControl1.SelectedTab = TPviewFile
         OpenFPEfile()
     End Sub
@@ -66,7 +66,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub rbtBasicItem_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbtBasicItem_CheckedChanged(sender As Object, e As EventArgs) Handles rbtBasicItem.CheckedChanged
 
         ' The stored name must match a Case label in GetSearchKeys and CheckPath, or both only
         ' show the select-an-option message.
@@ -78,7 +78,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub rbtAnimateItem_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbtAnimateItem_CheckedChanged(sender As Object, e As EventArgs) Handles rbtAnimateItem.CheckedChanged
 
         WhoIsChecked = rbtAnimateItem.Name
         btnGetScriptFilePath.Enabled = True
@@ -87,7 +87,7 @@ Partial Public Class frmMain
         btnFX.Enabled = True
     End Sub
 
-    Private Sub rtbAdvancedFPEfile_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rtbAdvancedFPEfile_CheckedChanged(sender As Object, e As EventArgs) Handles rtbAdvancedFPEfile.CheckedChanged
         WhoIsChecked = rtbAdvancedFPEfile.Name
         btnGetScriptFilePath.Enabled = True
         btnGetFolderPath.Enabled = True
@@ -95,7 +95,7 @@ Partial Public Class frmMain
         btnFX.Enabled = True
     End Sub
 
-    Private Sub RTBcharacters_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RTBcharacters_CheckedChanged(sender As Object, e As EventArgs) Handles RTBcharacters.CheckedChanged
         WhoIsChecked = RTBcharacters.Name
         btnGetScriptFilePath.Enabled = True
         btnGetFolderPath.Enabled = True
@@ -103,7 +103,7 @@ Partial Public Class frmMain
         btnFX.Enabled = True
     End Sub
 
-    Private Sub RTBthirdperson_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RTBthirdperson_CheckedChanged(sender As Object, e As EventArgs) Handles RTBthirdperson.CheckedChanged
         WhoIsChecked = RTBthirdperson.Name
         btnGetScriptFilePath.Enabled = True
         btnGetFolderPath.Enabled = True
@@ -111,7 +111,7 @@ Partial Public Class frmMain
         btnFX.Enabled = True
     End Sub
 
-    Private Sub RTBAmmo_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RTBAmmo_CheckedChanged(sender As Object, e As EventArgs) Handles RTBAmmo.CheckedChanged
         WhoIsChecked = RTBAmmo.Name
         btnGetScriptFilePath.Enabled = True
         btnGetFolderPath.Enabled = True
@@ -119,7 +119,7 @@ Partial Public Class frmMain
         btnFX.Enabled = True
     End Sub
 
-    Private Sub RTBweapons_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RTBweapons_CheckedChanged(sender As Object, e As EventArgs) Handles RTBweapons.CheckedChanged
         WhoIsChecked = RTBweapons.Name
         btnGetScriptFilePath.Enabled = True
         btnGetFolderPath.Enabled = True
@@ -127,7 +127,7 @@ Partial Public Class frmMain
         btnFX.Enabled = True
     End Sub
 
-    Private Sub RTBvegetation_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RTBvegetation_CheckedChanged(sender As Object, e As EventArgs) Handles RTBvegetation.CheckedChanged
         WhoIsChecked = RTBvegetation.Name
         btnGetScriptFilePath.Enabled = True
         btnGetFolderPath.Enabled = True
@@ -135,14 +135,14 @@ Partial Public Class frmMain
         btnFX.Enabled = True
     End Sub
 
-    Private Sub RTBmultitexture_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RTBmultitexture_CheckedChanged(sender As Object, e As EventArgs) Handles RTBmultitexture.CheckedChanged
         WhoIsChecked = RTBmultitexture.Name
         btnGetScriptFilePath.Enabled = True
         btnGetFolderPath.Enabled = True
         BTNaudio.Enabled = True
         btnFX.Enabled = True
     End Sub
-    Private Sub frmMain_Load(sender As Object, e As EventArgs)
+    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ReadUserNameFile()
         ' The tutorial tab is shown only when this file exists next to the program.
@@ -249,7 +249,7 @@ Partial Public Class frmMain
         End Select
 
     End Sub
-    Private Sub btnGetFolderPath_Click(sender As Object, e As EventArgs)
+    Private Sub btnGetFolderPath_Click(sender As Object, e As EventArgs) Handles btnGetFolderPath.Click
         ' Clearing isOpen lets the template load again below, which discards any earlier edits in
         ' RichTextBox1.
         If txtGetFolderPath.Text <> "" Then

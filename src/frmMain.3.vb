@@ -13,6 +13,9 @@ Partial Public Class frmMain
     Dim isOpen As Boolean
     Dim folderName As String
     Dim fpePath As String
+    Dim WhoIsChecked As String
+    Dim isMultiTex As Boolean
+    Dim rootFolderName As String
 
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TP_items As System.Windows.Forms.TabPage
@@ -165,12 +168,12 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub SaveFPEFileToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SaveFPEFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveFPEFileToolStripMenuItem.Click
         SaveMyFile()
     End Sub
 
 
-    Private Sub btnGetScriptFilePath_Click(sender As Object, e As EventArgs)
+    Private Sub btnGetScriptFilePath_Click(sender As Object, e As EventArgs) Handles btnGetScriptFilePath.Click
 
         ' A path already in the box clears isOpen, so browsing again reloads the description file
         ' into RichTextBox1 and replaces unsaved edits.
@@ -200,7 +203,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub BTNaudio_Click(sender As Object, e As EventArgs)
+    Private Sub BTNaudio_Click(sender As Object, e As EventArgs) Handles BTNaudio.Click
 
         If txtAudio.Text <> "" Then
             isOpen = False
@@ -228,7 +231,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnUserName_Click(sender As Object, e As EventArgs)
+    Private Sub btnUserName_Click(sender As Object, e As EventArgs) Handles btnUserName.Click
 
         If Not txtUserName.Text = String.Empty Then
             ' The untrimmed text overwrites the file, and ReadUserNameFile later puts the whole
@@ -303,7 +306,7 @@ Partial Public Class frmMain
 
     End Function
 
-    Private Sub btnSource_Click(sender As Object, e As EventArgs)
+    Private Sub btnSource_Click(sender As Object, e As EventArgs) Handles btnSource.Click
         With OpenFileDialog1
             .ShowDialog()
             strSource = .FileName
@@ -311,7 +314,7 @@ Partial Public Class frmMain
         End With
     End Sub
 
-    Private Sub btnDestination_Click(sender As Object, e As EventArgs)
+    Private Sub btnDestination_Click(sender As Object, e As EventArgs) Handles btnDestination.Click
         ' show file dialog, get selected file name.
         With SaveFileDialog1
             .ShowDialog()
@@ -320,7 +323,7 @@ Partial Public Class frmMain
         End With
     End Sub
 
-    Private Sub ButtonResize_Click_1(sender As Object, e As EventArgs)
+    Private Sub ButtonResize_Click_1(sender As Object, e As EventArgs) Handles ButtonResize.Click
         Try
             ' process source and destination file.
             If (strSource <> Nothing) And (strDestination <> Nothing) Then
@@ -356,7 +359,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnZip_Click(sender As Object, e As EventArgs)
+    Private Sub btnZip_Click(sender As Object, e As EventArgs) Handles btnZip.Click
 
         If txtSrcPath.Text = "" Or txtDestPath.Text = "" Then
             MsgBox("Please enter source and destiation paths, before do nothing", vbInformation, "Enter source and destiation paths")
@@ -368,7 +371,7 @@ Partial Public Class frmMain
     End Sub
 
 #Region "Zip and finish a bunch of folders"
-    Private Sub btnSrcPath_Click(sender As Object, e As EventArgs)
+    Private Sub btnSrcPath_Click(sender As Object, e As EventArgs) Handles btnSrcPath.Click
         ' Show the FolderBrowserDialog.
         Dim result As DialogResult = FolderBrowserDialog1.ShowDialog()
         ' Put selected folder path into textbox
@@ -380,7 +383,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnDestPath_Click(sender As Object, e As EventArgs)
+    Private Sub btnDestPath_Click(sender As Object, e As EventArgs) Handles btnDestPath.Click
         ' Show the FolderBrowserDialog.
         Dim result As DialogResult = FolderBrowserDialog1.ShowDialog()
         ' Put selected folder path into textbox
@@ -680,7 +683,7 @@ Partial Public Class frmMain
 
     End Sub
     ' open rtf file or txt file
-    Private Sub OpenRTFOrTXTFileToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OpenRTFOrTXTFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenRTFOrTXTFileToolStripMenuItem.Click
 
         Dim myOpenFileDialog As OpenFileDialog = New OpenFileDialog()
         myOpenFileDialog.Filter = "rtf Files (RTF Files)|*.rtf|txt Files (TXT Files)|*.txt"
