@@ -365,9 +365,9 @@ Partial Public Class frmMain
 
                     'Replace the FPE files
                     Dim startIndex As Integer = 0
-                    ' Find selects the first whole-word match and returns -1 when there is none.
-                    ' Assigning SelectedText then replaces only that selection, so later copies of
-                    ' the key stay as they were.
+                    ' Find returns the first whole-word match, or -1 when there is none. Each match
+                    ' is selected before SelectedText is assigned (Mono's Find does not select it),
+                    ' so only that match is replaced and later copies of the key stay as they were.
                     foundFiles = RichTextBox1.Find(strDesc, startIndex, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
 
                     'Handle wrong input in search text
@@ -380,6 +380,7 @@ Partial Public Class frmMain
                         ' Cuts the four-character ".fpe", so "chair.fpe" becomes "chair". If the
                         ' folder held no .fpe file, fpeFile is empty, Remove throws, and the Catch
                         ' shows the wrong-folder message.
+                        RichTextBox1.Select(foundFiles, strDesc.Length)
                         RichTextBox1.SelectedText = fpeFile.Remove(fpeFile.Length - 4, 4)
                     End If
 
@@ -392,6 +393,7 @@ Partial Public Class frmMain
                         MsgBox("Text not found")
 
                     Else
+                        RichTextBox1.Select(foundFiles2, strX_search.Length)
                         RichTextBox1.SelectedText = XFile
                     End If
 
@@ -404,6 +406,7 @@ Partial Public Class frmMain
                     If foundFiles3 = -1 Then
                         MsgBox("Text1 not found")
                     Else
+                        RichTextBox1.Select(foundFiles3, strTexture.Length)
                         RichTextBox1.SelectedText = multitexfile
                     End If
                 Else
@@ -417,6 +420,7 @@ Partial Public Class frmMain
 
                     Else
                         'Replace by the new file names.
+                        RichTextBox1.Select(foundFiles, strDesc.Length)
                         RichTextBox1.SelectedText = fpeFile.Remove(fpeFile.Length - 4, 4)
 
                     End If
@@ -432,6 +436,7 @@ Partial Public Class frmMain
                     Else
                         ' The multitexture template takes the model name without its ".x", while
                         ' the other branch writes the full file name.
+                        RichTextBox1.Select(foundFiles2, strX_search.Length)
                         RichTextBox1.SelectedText = XFile.Remove(XFile.Length - 2, 2)
                     End If
 

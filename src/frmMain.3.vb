@@ -9,7 +9,7 @@ Partial Public Class frmMain
     Dim buchOfDirsScriptPath As String
     Public strSource As String
     Public strDestination As String
-    Private myPath As String
+    Private myPath As String = Application.StartupPath & "\UserName.txt"
     Dim isOpen As Boolean
     Dim folderName As String
     Dim fpePath As String
@@ -74,17 +74,18 @@ Partial Public Class frmMain
             If LCase(ext1) = ".lua" Then
 
                 ScriptName = username & "\" & My.Computer.FileSystem.GetName(foundFile)
-                ' Find selects the first whole-word match counted from the start, and setting
-                ' SelectedText replaces that selection, so each .lua file uses up one occurrence
+                ' Find gives the first whole-word match counted from the start, which is selected
+                ' and replaced through SelectedText, so each .lua file uses up one occurrence
                 ' of strCheck, e.g. user "bob" and "door.lua" give "bob\door.lua".
                 Dim index As Integer = RichTextBox1.Find(strCheck, 0, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
 
                 ' MoveFile does not overwrite, so a file of the same name already under
                 ' scriptbank\<user> throws; this loop is outside the Try, so the exception leaves
-                ' checkLua with the match selected but not replaced.
+                ' checkLua with the match not replaced.
                 My.Computer.FileSystem.MoveFile(newplace, dest1)
 
                 If index <> -1 Then
+                    RichTextBox1.Select(index, strCheck.Length)
                     RichTextBox1.SelectedText = ScriptName
                 End If
 
@@ -135,17 +136,57 @@ Partial Public Class frmMain
                 ' of strCheck1 both get the same user\file name.
                 Dim index As Integer = RichTextBox1.Find(strCheck, 0, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
                 If index <> -1 Then
+                    RichTextBox1.Select(index, strCheck.Length)
                     RichTextBox1.SelectedText = AudioName
                 End If
 
                 Dim index1 As Integer = RichTextBox1.Find(strCheck1, 0, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
                 If index1 <> -1 Then
+                    RichTextBox1.Select(index1, strCheck1.Length)
                     RichTextBox1.SelectedText = AudioName
                 End If
 
             End If
         Next
 
+    End Sub
+
+    Private Sub checkFX(strCheck As String)
+
+        If txtFX.TextLength <= 0 Then
+            Exit Sub
+        End If
+
+        For Each foundFile As String In My.Computer.FileSystem.GetFiles(folderName)
+            If LCase(Path.GetExtension(foundFile)) = ".fx" Then
+                ' As checkLua does for a .lua file: the file goes under effectbank\<user> and the
+                ' first whole-word match of strCheck becomes <user>\<file>.
+                Dim index As Integer = RichTextBox1.Find(strCheck, 0, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
+                My.Computer.FileSystem.MoveFile(foundFile, folderName & "\effectbank\" & username & "\" & Path.GetFileName(foundFile))
+                If index <> -1 Then
+                    RichTextBox1.Select(index, strCheck.Length)
+                    RichTextBox1.SelectedText = username & "\" & Path.GetFileName(foundFile)
+                End If
+            End If
+        Next
+
+    End Sub
+
+    ' The keys are the entries that every template in FPE_Templates holds for these rows.
+    Private Sub btnEntryEntity_Click(sender As Object, e As EventArgs) Handles btnEntryEntity.Click
+        GetSearchKeys()
+    End Sub
+
+    Private Sub btnEntryScript_Click(sender As Object, e As EventArgs) Handles btnEntryScript.Click
+        checkLua("default.lua")
+    End Sub
+
+    Private Sub btnEntryAudio_Click(sender As Object, e As EventArgs) Handles btnEntryAudio.Click
+        checkAudio("default.wav", "default1.wav")
+    End Sub
+
+    Private Sub btnEntryFX_Click(sender As Object, e As EventArgs) Handles btnEntryFX.Click
+        checkFX("default.fx")
     End Sub
 
     Public Sub SaveMyFile()
@@ -168,7 +209,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub SaveFPEFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveFPEFileToolStripMenuItem.Click
+    Private Sub SaveFPEFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveFPEFileToolStripMenuItem.Click, btnSaveFPE.Click
         SaveMyFile()
     End Sub
 
@@ -203,9 +244,11 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub BTNaudio_Click(sender As Object, e As EventArgs) Handles BTNaudio.Click
+    Private Sub BTNaudio_Click(sender As Object, e As EventArgs) Handles BTNaudio.Click, btnFX.Click
 
-        If txtAudio.Text <> "" Then
+        ' The effect row's "Select folder" shares this handler and fills its own box.
+        Dim txtFolder As TextBox = If(sender Is btnFX, txtFX, txtAudio)
+        If txtFolder.Text <> "" Then
             isOpen = False
         End If
 
@@ -219,7 +262,7 @@ Partial Public Class frmMain
             ' Put selected folder path into textbox
             If (result = DialogResult.OK) Then
                 folderName = FolderBrowserDialog1.SelectedPath
-                txtAudio.Text = folderName
+                txtFolder.Text = folderName
             End If
 
             If File.Exists(fpePath) = True And isOpen = False Then
