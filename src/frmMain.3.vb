@@ -747,5 +747,55 @@ Partial Public Class frmMain
         End If
 
     End Sub
+    ' save rtf file or txt file
+    Private Sub SaveRTFOrTXTFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveRTFOrTXTFileToolStripMenuItem.Click
+
+        Dim mySaveFileDialog As SaveFileDialog = New SaveFileDialog()
+        mySaveFileDialog.Filter = "rtf Files (RTF Files)|*.rtf|txt Files (TXT Files)|*.txt"
+        mySaveFileDialog.Title = "Save a RTF or TXT file."
+
+        If mySaveFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            SaveRTFOrTXTFile(mySaveFileDialog.FileName)
+        End If
+
+    End Sub
+
+    Friend Sub SaveRTFOrTXTFile(fileName As String)
+        ' As in opening, the extension test is case-sensitive.
+        If fileName.EndsWith(".rtf") Then
+            RichTextBox1.SaveFile(fileName, RichTextBoxStreamType.RichText)
+        ElseIf fileName.EndsWith(".txt") Then
+            RichTextBox1.SaveFile(fileName, RichTextBoxStreamType.PlainText)
+        End If
+    End Sub
+
+    ' The Edit menu and the editor's context menu share these handlers.
+    Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyToolStripMenuItem.Click, CopyToolStripMenuItem1.Click
+        RichTextBox1.Copy()
+    End Sub
+
+    Private Sub CutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CutToolStripMenuItem.Click, CutToolStripMenuItem1.Click
+        RichTextBox1.Cut()
+    End Sub
+
+    Private Sub PasteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PasteToolStripMenuItem.Click, PasteToolStripMenuItem1.Click
+        RichTextBox1.Paste()
+    End Sub
+
+    Private Sub UndoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UndoToolStripMenuItem.Click, UndoToolStripMenuItem1.Click
+        RichTextBox1.Undo()
+    End Sub
+
+    Private Sub RedoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RedoToolStripMenuItem.Click, RedoToolStripMenuItem1.Click
+        RichTextBox1.Redo()
+    End Sub
+
+    Private Sub SelectAllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SelectAllToolStripMenuItem.Click, SelectAllToolStripMenuItem1.Click
+        RichTextBox1.SelectAll()
+    End Sub
+
+    Private Sub AboutGSRToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutGSRToolStripMenuItem.Click
+        MsgBox("Get Store Ready" & vbCrLf & "Version " & My.Application.Info.Version.ToString(), MsgBoxStyle.Information, "About GSR")
+    End Sub
 
 End Class
