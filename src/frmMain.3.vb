@@ -486,7 +486,7 @@ Partial Public Class frmMain
             For Each foundsorDir As String In System.IO.Directory.GetDirectories(item)
                 sorDir = foundsorDir
                 ' get the item folder name from the directory path
-                SubjectLineList = sorDir.Split("\")
+                SubjectLineList = sorDir.Split(Path.DirectorySeparatorChar)
                 ' The second-to-last path segment is the item folder that holds this bank, e.g.
                 ' "C:\in\Chair\scriptbank" gives "Chair", which names the item's folder in the
                 ' staging area.
@@ -582,12 +582,12 @@ Partial Public Class frmMain
             ' from the source, not from the copies under Store items ready.
             For Each itString In ListBox1.Items
                 sorResult = itString
-                SubjectLineList = itString.Split("\")
+                SubjectLineList = itString.Split(Path.DirectorySeparatorChar)
                 ' The folder name and the zip name both come from the last path segment, and the
                 ' archive is written beside the item folder, e.g. C:\in\Chair becomes
                 ' C:\in\Chair.zip.
                 sorResult1 = SubjectLineList(SubjectLineList.Length - 1)
-                SubjectLineList_1 = itString.Split("\")
+                SubjectLineList_1 = itString.Split(Path.DirectorySeparatorChar)
                 zipResult1 = SubjectLineList(SubjectLineList_1.Length - 1)
                 sorResult = sorResult.Remove(Len(sorResult) - Len(sorResult1), Len(sorResult1))
                 ' trim ended "\" sign
@@ -645,17 +645,17 @@ Partial Public Class frmMain
                         ' are used.
                         If ext.EndsWith(".jpg") Then
                             ' get folder name
-                            SubjectLineList = ext.Split("\")
+                            SubjectLineList = ext.Split(Path.DirectorySeparatorChar)
                             arrSub = SubjectLineList(SubjectLineList.Length - 2)
                             lbBunchPics.Items.Add(subDirFile)
                             Dim SubjectLineList3 As String()
                             ' Both outputs are named after the subfolder, e.g. C:\pics\Chair\a.jpg
                             ' gives Chair_150x150.jpg and Chair_1000x563.jpg beside it, so with
                             ' several pictures in one folder the last one wins.
-                            SubjectLineList3 = {subDir & "\" & arrSub & "_150x150.jpg"}
+                            SubjectLineList3 = {subDir & Path.DirectorySeparatorChar & arrSub & "_150x150.jpg"}
                             newPlace1 = String.Concat(SubjectLineList3)
                             Dim SubjectLineList4 As String()
-                            SubjectLineList4 = {oldPlace & "\" & arrSub & "_1000x563.jpg"}
+                            SubjectLineList4 = {oldPlace & Path.DirectorySeparatorChar & arrSub & "_1000x563.jpg"}
                             newPlace2 = String.Concat(SubjectLineList4)
                             ' This box appears once per picture and waits for the user before
                             ' resizing.

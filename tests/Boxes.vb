@@ -21,6 +21,11 @@ Public Module Boxes
         Return titles
     End Function
 
+    ''' <summary>Runs a click that must open no box; one that opens all the same is closed, and fails the test.</summary>
+    Public Sub WithoutBoxes(click As Action)
+        Assert.Empty(Answering(DialogResult.Cancel, click))
+    End Sub
+
     ''' <summary>Sets a private field of the form, as a folder dialog of the form would.</summary>
     Public Sub SetField(frm As frmMain, name As String, value As Object)
         GetType(frmMain).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm, value)

@@ -24,7 +24,7 @@ Public Class ModelsTabTests
     <Fact>
     Public Sub SavedNameComesBackAtTheNextStart()
         frm.txtUserName.Text = "bob"
-        frm.btnUserName.PerformClick()
+        WithoutBoxes(Sub() frm.btnUserName.PerformClick())
         Try
             Using nextStart As New frmMain()
                 nextStart.Show()
@@ -42,7 +42,7 @@ Public Class ModelsTabTests
         frm.rbtBasicItem.Checked = True
         frm.ChbDeleteBinDBO.Checked = deleteBinAndDbo
         frm.txtGetFolderPath.Text = item
-        frm.btnEntryEntity.PerformClick()
+        WithoutBoxes(Sub() frm.btnEntryEntity.PerformClick())
         Assert.Contains("desc          = chair" & vbLf & ";visualinfo" & vbLf & "model         = chair.x" & vbLf &
                         "textured      = chair_D.dds" & vbLf, frm.RichTextBox1.Text)
         Assert.True(Moved("entitybank", "chair.fpe") And Moved("entitybank", "chair.x") And Moved("entitybank", "chair_D.dds"))
@@ -54,7 +54,7 @@ Public Class ModelsTabTests
         frm.RichTextBox1.LoadFile(Path.Combine(Application.StartupPath, "FPE_Templates", "building1 multitex.fpe"), RichTextBoxStreamType.PlainText)
         frm.RTBmultitexture.Checked = True
         frm.txtGetFolderPath.Text = item
-        frm.btnEntryEntity.PerformClick()
+        WithoutBoxes(Sub() frm.btnEntryEntity.PerformClick())
         Assert.Contains("desc          = chair" & vbLf & ";visualinfo" & vbLf & "model         = chair" & vbLf & ";ai", frm.RichTextBox1.Text)
         Assert.True(Moved("entitybank", "chair.x") And Moved("entitybank", "chair_D.dds"))
     End Sub
@@ -62,7 +62,7 @@ Public Class ModelsTabTests
     <Fact>
     Public Sub ScriptEntriesNameOneScriptAndMoveBoth()
         frm.txtGetScriptFilePath.Text = item
-        frm.btnEntryScript.PerformClick()
+        WithoutBoxes(Sub() frm.btnEntryScript.PerformClick())
         Assert.Matches("aimain        = bob\\(door|light)\.lua\n", frm.RichTextBox1.Text)
         Assert.True(Moved("scriptbank", "bob", "door.lua") And Moved("scriptbank", "bob", "light.lua"))
     End Sub
@@ -70,17 +70,17 @@ Public Class ModelsTabTests
     <Fact>
     Public Sub AudioEntriesNameTheSoundInBothSoundEntries()
         frm.txtAudio.Text = item
-        frm.btnEntryAudio.PerformClick()
+        WithoutBoxes(Sub() frm.btnEntryAudio.PerformClick())
         Assert.Contains("soundset      = bob\creak.wav" & vbLf & "soundset1     = bob\creak.wav" & vbLf, frm.RichTextBox1.Text)
         Assert.True(Moved("audiobank", "bob", "creak.wav"))
     End Sub
 
     <Fact>
     Public Sub EffectEntriesNameTheEffectOnlyOnceAFolderIsChosen()
-        frm.btnEntryFX.PerformClick()
+        WithoutBoxes(Sub() frm.btnEntryFX.PerformClick())
         Assert.True(Moved("glow.fx"))
         frm.txtFX.Text = item
-        frm.btnEntryFX.PerformClick()
+        WithoutBoxes(Sub() frm.btnEntryFX.PerformClick())
         Assert.EndsWith("effect        = bob\glow.fx", frm.RichTextBox1.Text)
         Assert.True(Moved("effectbank", "bob", "glow.fx"))
     End Sub
