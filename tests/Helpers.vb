@@ -3,7 +3,7 @@ Imports System.Reflection
 ' Forms, fonts and dialogs under Mono are not safe to drive from two threads at once.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-Public Module Boxes
+Public Module Helpers
 
     ''' <summary>Closes, with the given answer, each box or dialog that a click opens, and returns their titles.</summary>
     Public Function Answering(answer As DialogResult, click As Action) As List(Of String)
