@@ -51,18 +51,20 @@ Partial Public Class frmMain
     Private Sub check_ddsFile()
         Dim ext As String
         Dim dosyabul As String
+        Dim hasDds As Boolean = False
         For Each File As String In My.Computer.FileSystem.GetFiles(txtGetFolderPath.Text.Trim())
             dosyabul = File
             ext = Path.GetExtension(dosyabul)
-            ' A message is shown for every file in the folder, including a "no dds" message for
-            ' each file that is not a dds file.
+            ' A message is shown for every dds file, and the "no dds" message once, when there
+            ' is none.
             If ext = ".dds" Then
-
+                hasDds = True
                 MsgBox("The file extension is " & ext)
-            Else
-                MsgBox("There is not dds files")
             End If
         Next
+        If Not hasDds Then
+            MsgBox("There is not dds files")
+        End If
 
     End Sub
 
@@ -305,9 +307,10 @@ Partial Public Class frmMain
         Dim searchString As String
         Dim old_n As String  'This is the old Name that we will Replace by "newName " variable
 
-        ' Nothing happens until a folder has been chosen. The files are read from folderName,
-        ' which is set together with this text box.
+        ' Nothing happens until a folder has been chosen. The files are read from the folder in
+        ' this text box, whatever folder another button chose since.
         If txtGetFolderPath.TextLength > 0 Then
+            folderName = txtGetFolderPath.Text.Trim
 
             stringTarget = ""
             stringTaregtn = ""
@@ -324,32 +327,29 @@ Partial Public Class frmMain
                 'Look for the multitex file in the entered path and read its files.
                 For Each File As String In My.Computer.FileSystem.GetFiles(folderName)
                     ext = Path.GetExtension(File) 'we will use this varible in some lines
-                    ' These extension tests are case-sensitive, so "model.X" or "skin.DDS" is not
-                    ' read here. The move loop below lowercases the extension and still moves such
-                    ' files.
-                    If ext = ".fpe" Then
+                    ' As in the move loop below, the extension's case does not matter, so "model.X"
+                    ' and "skin_D.DDS" are read too.
+                    If LCase(ext) = ".fpe" Then
                         'As we know, there is almost four files by folder, first only one fpe file; for this reason we look for one here.
                         fpeFile = My.Computer.FileSystem.GetName(File)
 
 
-                    ElseIf ext = ".x" Then 'note: "FindFiles" does not seem to support searches with wildcards in the extension.
+                    ElseIf LCase(ext) = ".x" Then 'note: "FindFiles" does not seem to support searches with wildcards in the extension.
 
 
                         XFile = My.Computer.FileSystem.GetName(File)
 
-                        ' Strips the two-character ".x", so "chair.x" gives "chair". Only
-                        ' lowercase ".x" reaches here because the extension test above is
-                        ' case-sensitive.
+                        ' Strips the two-character ".x", so "chair.x" gives "chair".
                         rootFolderName = XFile.Remove(XFile.Length - 2, 2)
 
-                    ElseIf ext = ".dds" Then
+                    ElseIf LCase(ext) = ".dds" Then
                         'Now, we look for dds files
                         ddsFile = My.Computer.FileSystem.GetName(File)
 
-                        ' Only a texture ending in "_D.dds" (case-sensitive) is used. With
+                        ' Only a texture whose name ends in "_D" (case-sensitive) is used. With
                         ' several, the last one listed wins. With none, multitexfile stays empty
                         ' and the template's texture entry is replaced by an empty string.
-                        If ddsFile.EndsWith("_D.dds") Then
+                        If Path.GetFileNameWithoutExtension(ddsFile).EndsWith("_D") Then
 
                             multitexfile = ddsFile
                         End If
@@ -373,13 +373,14 @@ Partial Public Class frmMain
                     'Handle wrong input in search text
                     If foundFiles = -1 Then
                         MsgBox("Text not found")
-                        ' Only this not-found case leaves the method, so the move loop is skipped.
-                        ' The other not-found cases just warn, and the files are still moved.
+                        ' This not-found case and a failure below leave the method, so the move
+                        ' loop is skipped. The other not-found cases just warn, and the files are
+                        ' still moved.
                         Exit Sub
                     Else
                         ' Cuts the four-character ".fpe", so "chair.fpe" becomes "chair". If the
                         ' folder held no .fpe file, fpeFile is empty, Remove throws, and the Catch
-                        ' shows the wrong-folder message.
+                        ' shows the wrong-folder message and moves nothing.
                         RichTextBox1.Select(foundFiles, strDesc.Length)
                         RichTextBox1.SelectedText = fpeFile.Remove(fpeFile.Length - 4, 4)
                     End If
@@ -445,6 +446,7 @@ Partial Public Class frmMain
             Catch ex As Exception
                 'If the path  is wrong, we catch the error message here.
                 MsgBox("Please select correct folder, such as, entitybank", MsgBoxStyle.Information, "Select the correct folder")
+                Exit Sub
 
             End Try
             'Now, we have to move the files into an entitybank folder
@@ -470,8 +472,9 @@ Partial Public Class frmMain
                     My.Computer.FileSystem.MoveFile(stringTarget, stringTaregtn)
                 ElseIf (LCase(ext) = ".bin" Or LCase(ext) = ".dbo") AndAlso ChbDeleteBinDBO.Checked = True Then
                     ' Runs only when the checkbox is ticked. The .bin and .dbo files go to the
-                    ' Recycle Bin through the system dialogs instead of being deleted outright.
-                    My.Computer.FileSystem.DeleteFile(File, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
+                    ' Recycle Bin through the system dialogs instead of being deleted outright; a
+                    ' file whose dialog is cancelled stays.
+                    My.Computer.FileSystem.DeleteFile(File, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
 
                 End If
 

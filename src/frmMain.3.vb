@@ -41,6 +41,8 @@ Partial Public Class frmMain
         If txtGetScriptFilePath.TextLength <= 0 Then
             Exit Sub
         End If
+        ' The scripts are taken from the folder shown, whatever folder another button chose since.
+        folderName = txtGetScriptFilePath.Text.Trim
 
         Dim ScriptName As String = ""
         Dim ext1 As String = ""
@@ -52,8 +54,8 @@ Partial Public Class frmMain
             ' This runs once per subfolder of folderName, so with no subfolders nothing is
             ' created; a failure here is only shown and the moves below still run.
             For Each foundDir As String In My.Computer.FileSystem.GetDirectories(folderName)
-                If My.Computer.FileSystem.DirectoryExists("scriptbank") = False Then
-                    My.Computer.FileSystem.CreateDirectory("scriptbank")
+                If My.Computer.FileSystem.DirectoryExists(folderName & "\scriptbank") = False Then
+                    My.Computer.FileSystem.CreateDirectory(folderName & "\scriptbank")
                 End If
             Next
         Catch ex As Exception
@@ -99,6 +101,7 @@ Partial Public Class frmMain
         If txtAudio.TextLength <= 0 Then
             Exit Sub
         End If
+        folderName = txtAudio.Text.Trim
         Dim AudioName As String = ""
         Dim AudioName1 As String = ""
         Dim ext1 As String = ""
@@ -107,8 +110,8 @@ Partial Public Class frmMain
         Dim filepath As String = ""
         Try
             For Each foundDir As String In My.Computer.FileSystem.GetDirectories(folderName)
-                If My.Computer.FileSystem.DirectoryExists("audiobank") = False Then
-                    My.Computer.FileSystem.CreateDirectory("audiobank")
+                If My.Computer.FileSystem.DirectoryExists(folderName & "\audiobank") = False Then
+                    My.Computer.FileSystem.CreateDirectory(folderName & "\audiobank")
                 End If
             Next
         Catch ex As Exception
@@ -156,6 +159,7 @@ Partial Public Class frmMain
         If txtFX.TextLength <= 0 Then
             Exit Sub
         End If
+        folderName = txtFX.Text.Trim
 
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(folderName)
             If LCase(Path.GetExtension(foundFile)) = ".fx" Then
@@ -334,6 +338,9 @@ Partial Public Class frmMain
         ' before the source is deleted or overwritten below.
         imgThumbs.Dispose()
         imgThumbs = Nothing
+        ' The preview holds the last output open, so it is released before any file is replaced.
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
+        PictureBox1.Image = Nothing
 
         If strImageSrcPath = strImageDesPath Then
             File.Delete(strImageSrcPath)
@@ -388,6 +395,8 @@ Partial Public Class frmMain
 
         Dim sourcePath As String = txtSrcPath.Text.Trim
         Dim zipPath As String = txtDestPath.Text.Trim
+        ' A destination picked as a folder gets an archive named after the source folder.
+        If Directory.Exists(zipPath) Then zipPath = zipPath & "\" & Path.GetFileName(sourcePath) & ".zip"
 
         Try
             Using zip As ZipFile = New ZipFile()
@@ -419,8 +428,7 @@ Partial Public Class frmMain
         Dim result As DialogResult = FolderBrowserDialog1.ShowDialog()
         ' Put selected folder path into textbox
         If (result = DialogResult.OK) Then
-            ' folderName is shared, so browsing here also changes the folder that checkLua,
-            ' checkAudio and SaveMyFile work on.
+            ' folderName is shared, so browsing here also changes where SaveMyFile's dialog opens.
             folderName = FolderBrowserDialog1.SelectedPath
             txtSrcPath.Text = folderName
         End If
@@ -461,12 +469,12 @@ Partial Public Class frmMain
         ' check if user put path into textbox
         Dim pathInTextbox As String
         ' If the dialog is cancelled but the box already holds a path, the run goes on with the
-        ' previous folderName.
+        ' path in the box.
         If txtGetMultiFolderPath.Text.Trim = "" Then Exit Sub
         pathInTextbox = txtGetMultiFolderPath.Text.Trim
 
         ' Create a DirectoryInfo object based on the path string.
-        Dim DirInfo As New System.IO.DirectoryInfo(folderName)
+        Dim DirInfo As New System.IO.DirectoryInfo(pathInTextbox)
 
         Dim arrDelStr As String = ""
         Dim subDirs = ""
@@ -475,9 +483,10 @@ Partial Public Class frmMain
 
         ' list the item folders
         Dim drInfo As System.IO.DirectoryInfo
-        ' ListBox1 is not cleared, so running this again adds the folders a second time and they
-        ' are copied and zipped again.
-        For Each foundsubDir As String In System.IO.Directory.GetDirectories(folderName)
+        ' Both lists start empty, so running this again lists only the folders chosen now.
+        ListBox1.Items.Clear()
+        ListBox2.Items.Clear()
+        For Each foundsubDir As String In System.IO.Directory.GetDirectories(pathInTextbox)
             subDirs = foundsubDir
             drInfo = New System.IO.DirectoryInfo(subDirs)
             ListBox1.Items.Add(subDirs)
@@ -519,12 +528,12 @@ Partial Public Class frmMain
                         newplace = String.Concat(SubjectLineList)
                         SubjectLineList = {My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name + "\" + txtUserName.Text.Trim + "\" + drInfo.Name}
                         buchOfDirsScriptPath = String.Concat(SubjectLineList)
+                    Case Else
+                        ' A subfolder that is none of the banks is neither listed nor copied.
+                        Continue For
                 End Select
                 ListBox2.Items.Add(sorDir)
 
-                ' For a subfolder whose name matches none of the cases above, newplace still holds
-                ' the target of the previous subfolder (or "" for the first one), so its contents
-                ' go into that earlier target.
                 CreateEntityDirBunch(sorDir, newplace)
 
             Next
@@ -638,12 +647,12 @@ Partial Public Class frmMain
                 For Each subDir As String In System.IO.Directory.GetDirectories(folderName)
                     oldPlace = subDir
                     ' GetFiles returns a fixed array, so outputs written during this loop are not
-                    ' picked up in this run, only in the next one.
+                    ' picked up in this run; in the next one they are skipped by name.
                     For Each subDirFile As String In System.IO.Directory.GetFiles(subDir)
                         Dim ext As String = subDirFile
-                        ' Only names ending in lower-case ".jpg" directly inside each subfolder
-                        ' are used.
-                        If ext.EndsWith(".jpg") Then
+                        ' Only names ending in lower-case ".jpg" directly inside each subfolder,
+                        ' other than the two outputs, are used.
+                        If ext.EndsWith(".jpg") And Not ext.EndsWith("_150x150.jpg") And Not ext.EndsWith("_1000x563.jpg") Then
                             ' get folder name
                             SubjectLineList = ext.Split(Path.DirectorySeparatorChar)
                             arrSub = SubjectLineList(SubjectLineList.Length - 2)
@@ -699,9 +708,8 @@ Partial Public Class frmMain
         Dim bmp As New Bitmap(imgThumbs, intWidth, intHeight)
         Dim imgFormat As ImageFormat = imgThumbs.RawFormat
 
-        ' Disposing here releases the source file; on a second run btnBunchPics_Click passes an
-        ' earlier output such as Chair_150x150.jpg as both source and destination, which the
-        ' delete below relies on.
+        ' Disposing here releases the source file, which the delete below relies on when the
+        ' source is also the destination.
         imgThumbs.Dispose()
         imgThumbs = Nothing
 
@@ -720,8 +728,10 @@ Partial Public Class frmMain
 
     Private Sub lbBunchPics_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbBunchPics.SelectedIndexChanged
         If lbBunchPics.SelectedItem IsNot Nothing Then
-            ' The shown picture keeps its file open while displayed.
+            ' The shown picture keeps its file open while displayed; the one shown before is released.
+            Dim shownBefore As Image = PicBunchPics.Image
             PicBunchPics.Image = Image.FromFile(CStr(lbBunchPics.SelectedItem))
+            If shownBefore IsNot Nothing Then shownBefore.Dispose()
         End If
 
     End Sub

@@ -50,6 +50,27 @@ Public Class ModelsTabTests
     End Sub
 
     <Fact>
+    Public Sub EntityEntriesReadUpperCaseExtensions()
+        For Each name In {"chair.fpe", "chair.x", "chair_D.dds"}
+            File.Move(Path.Combine(item, name), Path.Combine(item, Path.GetFileNameWithoutExtension(name) & Path.GetExtension(name).ToUpper()))
+        Next
+        frm.rbtBasicItem.Checked = True
+        frm.txtGetFolderPath.Text = item
+        WithoutBoxes(Sub() frm.btnEntryEntity.PerformClick())
+        Assert.Contains("desc          = chair" & vbLf & ";visualinfo" & vbLf & "model         = chair.X" & vbLf &
+                        "textured      = chair_D.DDS" & vbLf, frm.RichTextBox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub EntityEntriesMoveNothingWhenTheFolderHoldsNoTemplate()
+        File.Delete(Path.Combine(item, "chair.fpe"))
+        frm.rbtBasicItem.Checked = True
+        frm.txtGetFolderPath.Text = item
+        Assert.Equal({"Select the correct folder"}, Answering(DialogResult.OK, Sub() frm.btnEntryEntity.PerformClick()))
+        Assert.True(Moved("chair.x") And Moved("chair_D.dds"))
+    End Sub
+
+    <Fact>
     Public Sub MultitextureEntriesTakeNoTextureAndTheModelWithoutItsExtension()
         frm.RichTextBox1.LoadFile(Path.Combine(Application.StartupPath, "FPE_Templates", "building1 multitex.fpe"), RichTextBoxStreamType.PlainText)
         frm.RTBmultitexture.Checked = True
@@ -61,7 +82,14 @@ Public Class ModelsTabTests
 
     <Fact>
     Public Sub ScriptEntriesNameOneScriptAndMoveBoth()
-        frm.txtGetScriptFilePath.Text = item
+        frm.rbtBasicItem.Checked = True
+        frm.txtUserName.Text = "bob"
+        frm.FolderBrowserDialog1.SelectedPath = item
+        Answering(DialogResult.OK, Sub() frm.btnGetScriptFilePath.PerformClick())
+        frm.TabControl1.SelectedTab = frm.TP_items
+        ' Choosing a zip source afterwards leaves the scripts' folder as shown.
+        frm.FolderBrowserDialog1.SelectedPath = Path.GetDirectoryName(item)
+        Answering(DialogResult.OK, Sub() frm.btnSrcPath.PerformClick())
         WithoutBoxes(Sub() frm.btnEntryScript.PerformClick())
         Assert.Matches("aimain        = bob\\(door|light)\.lua\n", frm.RichTextBox1.Text)
         Assert.True(Moved("scriptbank", "bob", "door.lua") And Moved("scriptbank", "bob", "light.lua"))

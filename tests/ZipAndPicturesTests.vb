@@ -58,6 +58,12 @@ Public Class ZipAndPicturesTests
         frm.txtDestPath.Text = root & ".zip"
         WithoutBoxes(Sub() frm.btnZip.PerformClick())
         Assert.Equal({"chair.fpe", "entitybank/", "entitybank/chair.x"}, EntriesOf(root & ".zip"))
+        ' A destination picked as a folder gets an archive named after the source.
+        Dim picked = Directory.CreateDirectory(Path.Combine(Path.GetDirectoryName(root), "picked")).FullName
+        frm.FolderBrowserDialog1.SelectedPath = picked
+        Answering(DialogResult.OK, Sub() frm.btnDestPath.PerformClick())
+        WithoutBoxes(Sub() frm.btnZip.PerformClick())
+        Assert.Equal({"chair.fpe", "entitybank/", "entitybank/chair.x"}, EntriesOf(Path.Combine(picked, "items.zip")))
     End Sub
 
     <Fact>
@@ -80,6 +86,8 @@ Public Class ZipAndPicturesTests
     <Fact>
     Public Sub BunchSelectCopiesEachBankIntoStoreItemsReady()
         NewItems()
+        Directory.CreateDirectory(Path.Combine(root, "Chair", "docs"))
+        File.WriteAllText(Path.Combine(root, "Chair", "docs", "notes.txt"), "not for the store")
         frm.TabControl1.SelectedTab = frm.TPBunchOfDirs
         frm.txtUserName.Text = "bob"
         frm.FolderBrowserDialog1.SelectedPath = root
@@ -92,6 +100,14 @@ Public Class ZipAndPicturesTests
                 Assert.True(File.Exists(Path.Combine(readyFolder, item, bank, "bob", bank & ".txt")))
             Next
         Next
+        Assert.Empty(Directory.GetFiles(readyFolder, "notes.txt", SearchOption.AllDirectories))
+        ' Cancelled after another folder was browsed, it takes the folder in its box again.
+        frm.TabControl1.SelectedTab = frm.TP_items
+        frm.FolderBrowserDialog1.SelectedPath = Path.Combine(root, "Chair")
+        Answering(DialogResult.OK, Sub() frm.btnSrcPath.PerformClick())
+        frm.TabControl1.SelectedTab = frm.TPBunchOfDirs
+        Assert.Single(Answering(DialogResult.Cancel, Sub() frm.btnGetMultiFolder.PerformClick()))
+        Assert.Equal({Path.Combine(root, "Chair"), Path.Combine(root, "Table")}, frm.ListBox1.Items.Cast(Of String)().OrderBy(Function(name) name))
     End Sub
 
     <Fact>
@@ -118,6 +134,9 @@ Public Class ZipAndPicturesTests
         Assert.Equal({picture}, frm.lbBunchPics.Items.Cast(Of String)().ToArray())
         frm.lbBunchPics.SelectedIndex = 0
         Assert.Equal(New Size(1200, 900), frm.PicBunchPics.Image.Size)
+        ' A second run takes the picture again, not the pictures made from it.
+        Assert.Equal(2, Answering(DialogResult.OK, Sub() frm.btnBunchPics.PerformClick()).Count)
+        Assert.Equal(New Size(1000, 563), SizeOf(Path.Combine(root, "Chair", "Chair_1000x563.jpg")))
     End Sub
 
 End Class
