@@ -65,13 +65,9 @@ Partial Public Class frmMain
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(folderName)
 
             ext1 = Path.GetExtension(foundFile)
-            Dim SubjectLineList3 As String()
-            SubjectLineList3 = {folderName + "\" + Path.GetFileName(foundFile)}
-            newplace = String.Concat(SubjectLineList3)
+            newplace = folderName + "\" + Path.GetFileName(foundFile)
 
-            Dim SubjectLineList4 As String()
-            SubjectLineList4 = {folderName & "\scriptbank\" & username & "\" & Path.GetFileName(foundFile)}
-            dest1 = String.Concat(SubjectLineList4)
+            dest1 = folderName & "\scriptbank\" & username & "\" & Path.GetFileName(foundFile)
 
             If LCase(ext1) = ".lua" Then
 
@@ -124,14 +120,9 @@ Partial Public Class frmMain
 
             If LCase(ext1) = ".wav" Or LCase(ext1) = ".ogg" Then
                 AudioName = username & "\" & My.Computer.FileSystem.GetName(foundFile)
-                Dim SubjectLineList3 As String()
+                newplace = folderName + "\" + Path.GetFileName(foundFile)
 
-                SubjectLineList3 = {folderName + "\" + Path.GetFileName(foundFile)}
-                newplace = String.Concat(SubjectLineList3)
-
-                Dim SubjectLineList4 As String()
-                SubjectLineList4 = {folderName & "\audiobank\" & username & "\" & Path.GetFileName(foundFile)}
-                dest1 = String.Concat(SubjectLineList4)
+                dest1 = folderName & "\audiobank\" & username & "\" & Path.GetFileName(foundFile)
 
                 My.Computer.FileSystem.MoveFile(newplace, dest1)
                 ' The file is moved before the text is searched, so a failed move leaves both
@@ -515,19 +506,14 @@ Partial Public Class frmMain
                 ' ready\Chair\entitybank.
                 Select Case drInfo.Name
                     Case "audiobank"
-                        SubjectLineList = {My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name + "\" + txtUserName.Text.Trim}
-                        newplace = String.Concat(SubjectLineList)
+                        newplace = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name + "\" + txtUserName.Text.Trim
                     Case "entitybank"
-                        SubjectLineList = {My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name}
-                        newplace = String.Concat(SubjectLineList)
+                        newplace = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name
                     Case "effectbank"
-                        SubjectLineList = {My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name + "\" + txtUserName.Text.Trim}
-                        newplace = String.Concat(SubjectLineList)
+                        newplace = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name + "\" + txtUserName.Text.Trim
                     Case "scriptbank"
-                        SubjectLineList = {My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name + "\" + txtUserName.Text.Trim}
-                        newplace = String.Concat(SubjectLineList)
-                        SubjectLineList = {My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name + "\" + txtUserName.Text.Trim + "\" + drInfo.Name}
-                        buchOfDirsScriptPath = String.Concat(SubjectLineList)
+                        newplace = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name + "\" + txtUserName.Text.Trim
+                        buchOfDirsScriptPath = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name + "\" + txtUserName.Text.Trim + "\" + drInfo.Name
                     Case Else
                         ' A subfolder that is none of the banks is neither listed nor copied.
                         Continue For
@@ -657,15 +643,11 @@ Partial Public Class frmMain
                             SubjectLineList = ext.Split(Path.DirectorySeparatorChar)
                             arrSub = SubjectLineList(SubjectLineList.Length - 2)
                             lbBunchPics.Items.Add(subDirFile)
-                            Dim SubjectLineList3 As String()
                             ' Both outputs are named after the subfolder, e.g. C:\pics\Chair\a.jpg
                             ' gives Chair_150x150.jpg and Chair_1000x563.jpg beside it, so with
                             ' several pictures in one folder the last one wins.
-                            SubjectLineList3 = {subDir & Path.DirectorySeparatorChar & arrSub & "_150x150.jpg"}
-                            newPlace1 = String.Concat(SubjectLineList3)
-                            Dim SubjectLineList4 As String()
-                            SubjectLineList4 = {oldPlace & Path.DirectorySeparatorChar & arrSub & "_1000x563.jpg"}
-                            newPlace2 = String.Concat(SubjectLineList4)
+                            newPlace1 = subDir & Path.DirectorySeparatorChar & arrSub & "_150x150.jpg"
+                            newPlace2 = oldPlace & Path.DirectorySeparatorChar & arrSub & "_1000x563.jpg"
                             ' This box appears once per picture and waits for the user before
                             ' resizing.
                             MsgBox(newPlace1 + " - " + newPlace2)
