@@ -1,5 +1,4 @@
 Imports Ionic.Zip
-Imports System.Drawing.Imaging
 Imports System.IO
 
 Partial Public Class frmMain
@@ -99,11 +98,9 @@ Partial Public Class frmMain
         End If
         folderName = txtAudio.Text.Trim
         Dim AudioName As String = ""
-        Dim AudioName1 As String = ""
         Dim ext1 As String = ""
         Dim newplace As String = ""
         Dim dest1 As String = ""
-        Dim filepath As String = ""
         Try
             For Each foundDir As String In My.Computer.FileSystem.GetDirectories(folderName)
                 If My.Computer.FileSystem.DirectoryExists(folderName & "\audiobank") = False Then
@@ -323,7 +320,6 @@ Partial Public Class frmMain
         End If
 
         Dim bmp As New Bitmap(imgThumbs, intWidth, intHeight)
-        Dim imgFormat As ImageFormat = imgThumbs.RawFormat
 
         ' Image.FromFile keeps the source file open until the image is disposed, so this must come
         ' before the source is deleted or overwritten below.
@@ -464,9 +460,6 @@ Partial Public Class frmMain
         If txtGetMultiFolderPath.Text.Trim = "" Then Exit Sub
         pathInTextbox = txtGetMultiFolderPath.Text.Trim
 
-        ' Create a DirectoryInfo object based on the path string.
-        Dim DirInfo As New System.IO.DirectoryInfo(pathInTextbox)
-
         Dim arrDelStr As String = ""
         Dim subDirs = ""
         Dim sorDir = ""
@@ -479,7 +472,6 @@ Partial Public Class frmMain
         ListBox2.Items.Clear()
         For Each foundsubDir As String In System.IO.Directory.GetDirectories(pathInTextbox)
             subDirs = foundsubDir
-            drInfo = New System.IO.DirectoryInfo(subDirs)
             ListBox1.Items.Add(subDirs)
         Next
         For Each item In ListBox1.Items
@@ -570,7 +562,6 @@ Partial Public Class frmMain
         Dim sorResult1 As String
         Dim zipResult1 As String
         Dim SubjectLineList As String()
-        Dim SubjectLineList_1 As String()
         Try
 
             ' ListBox1 holds the item folders of the chosen source, so these archives are built
@@ -582,8 +573,7 @@ Partial Public Class frmMain
                 ' archive is written beside the item folder, e.g. C:\in\Chair becomes
                 ' C:\in\Chair.zip.
                 sorResult1 = SubjectLineList(SubjectLineList.Length - 1)
-                SubjectLineList_1 = itString.Split(Path.DirectorySeparatorChar)
-                zipResult1 = SubjectLineList(SubjectLineList_1.Length - 1)
+                zipResult1 = SubjectLineList(SubjectLineList.Length - 1)
                 sorResult = sorResult.Remove(Len(sorResult) - Len(sorResult1), Len(sorResult1))
                 ' trim ended "\" sign
                 sorResult = sorResult.Remove(Len(sorResult) - 1, 1)
@@ -623,7 +613,6 @@ Partial Public Class frmMain
             folderName = FolderBrowserDialog1.SelectedPath
             txtBunchPics.Text = folderName
             ' create thumbs and 1000 x 563 px pictures
-            Dim oldPlace As String
             Dim newPlace1 As String
             Dim newPlace2 As String
             Dim arrSub As String
@@ -631,23 +620,21 @@ Partial Public Class frmMain
             ' A failure stops the remaining folders but does not skip the cursor reset below.
             Try
                 For Each subDir As String In System.IO.Directory.GetDirectories(folderName)
-                    oldPlace = subDir
                     ' GetFiles returns a fixed array, so outputs written during this loop are not
                     ' picked up in this run; in the next one they are skipped by name.
                     For Each subDirFile As String In System.IO.Directory.GetFiles(subDir)
-                        Dim ext As String = subDirFile
                         ' Only names ending in lower-case ".jpg" directly inside each subfolder,
                         ' other than the two outputs, are used.
-                        If ext.EndsWith(".jpg") And Not ext.EndsWith("_150x150.jpg") And Not ext.EndsWith("_1000x563.jpg") Then
+                        If subDirFile.EndsWith(".jpg") And Not subDirFile.EndsWith("_150x150.jpg") And Not subDirFile.EndsWith("_1000x563.jpg") Then
                             ' get folder name
-                            SubjectLineList = ext.Split(Path.DirectorySeparatorChar)
+                            SubjectLineList = subDirFile.Split(Path.DirectorySeparatorChar)
                             arrSub = SubjectLineList(SubjectLineList.Length - 2)
                             lbBunchPics.Items.Add(subDirFile)
                             ' Both outputs are named after the subfolder, e.g. C:\pics\Chair\a.jpg
                             ' gives Chair_150x150.jpg and Chair_1000x563.jpg beside it, so with
                             ' several pictures in one folder the last one wins.
                             newPlace1 = subDir & Path.DirectorySeparatorChar & arrSub & "_150x150.jpg"
-                            newPlace2 = oldPlace & Path.DirectorySeparatorChar & arrSub & "_1000x563.jpg"
+                            newPlace2 = subDir & Path.DirectorySeparatorChar & arrSub & "_1000x563.jpg"
                             ' This box appears once per picture and waits for the user before
                             ' resizing.
                             MsgBox(newPlace1 + " - " + newPlace2)
@@ -688,7 +675,6 @@ Partial Public Class frmMain
         End If
 
         Dim bmp As New Bitmap(imgThumbs, intWidth, intHeight)
-        Dim imgFormat As ImageFormat = imgThumbs.RawFormat
 
         ' Disposing here releases the source file, which the delete below relies on when the
         ' source is also the destination.

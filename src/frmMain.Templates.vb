@@ -50,11 +50,9 @@ Partial Public Class frmMain
     End Sub
     Private Sub check_ddsFile()
         Dim ext As String
-        Dim dosyabul As String
         Dim hasDds As Boolean = False
         For Each File As String In My.Computer.FileSystem.GetFiles(txtGetFolderPath.Text.Trim())
-            dosyabul = File
-            ext = Path.GetExtension(dosyabul)
+            ext = Path.GetExtension(File)
             ' A message is shown for every dds file, and the "no dds" message once, when there
             ' is none.
             If ext = ".dds" Then
@@ -160,9 +158,7 @@ Partial Public Class frmMain
     ''' its branch skips the texture step.
     ''' </summary>
     Private Sub GetSearchKeys()
-        Dim Desc As String
-        Desc = WhoIsChecked
-        Select Case Desc
+        Select Case WhoIsChecked
             Case "rbtBasicItem"
                 isMultiTex = False
                 modifyFPE("building1", "Snow_D.dds", "building1.x")
@@ -214,10 +210,7 @@ Partial Public Class frmMain
     ''' option chosen, fpePath keeps its earlier value.
     ''' </summary>
     Private Sub CheckPath()
-        Dim Desc As String = WhoIsChecked
-
-
-        Select Case Desc
+        Select Case WhoIsChecked
             Case "rbtBasicItem"
                 fpePath = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\Store items seller\FPE_Templates\building1.fpe"
             Case "rbtAnimateItem"
@@ -292,20 +285,13 @@ Partial Public Class frmMain
     Private Sub modifyFPE(strDesc As String, strTexture As String, strX_search As String)
 
         Dim fpeFile As String
-        Dim bmpFile As String
-        Dim dbbfile As String
-        Dim FromDirectory As String
         Dim foundFiles As Integer
         Dim stringTarget As String
         Dim stringTaregtn As String
         Dim ext As String
-        Dim pic As String
-        Dim binfile As String
         Dim ddsFile As String
         Dim XFile As String
         Dim multitexfile As String
-        Dim searchString As String
-        Dim old_n As String  'This is the old Name that we will Replace by "newName " variable
 
         ' Nothing happens until a folder has been chosen. The files are read from the folder in
         ' this text box, whatever folder another button chose since.
@@ -319,8 +305,6 @@ Partial Public Class frmMain
             ext = ""
             XFile = ""
             multitexfile = ""
-            old_n = "" 'name to replace
-            Dim newName As String = "" 'This is the new name that will replace in the fpe file.
 
             Try
 
