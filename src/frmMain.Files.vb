@@ -5,7 +5,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Dim username As String
-    Dim buchOfDirsScriptPath As String
+    Dim bunchOfDirsScriptPath As String
     Public strSource As String
     Public strDestination As String
     Private myPath As String = Application.StartupPath & "\UserName.txt"
@@ -360,7 +360,7 @@ Partial Public Class frmMain
         End With
     End Sub
 
-    Private Sub ButtonResize_Click_1(sender As Object, e As EventArgs) Handles ButtonResize.Click
+    Private Sub ButtonResize_Click(sender As Object, e As EventArgs) Handles ButtonResize.Click
         Try
             ' process source and destination file.
             If (strSource <> Nothing) And (strDestination <> Nothing) Then
@@ -444,7 +444,7 @@ Partial Public Class frmMain
         End If
         Dim newplace As String
         ' create folders tree
-        Dim SubjectLineList As String()
+        Dim pathParts As String()
         ' Show the FolderBrowserDialog.
         Dim result As DialogResult = FolderBrowserDialog1.ShowDialog()
         newplace = ""
@@ -460,7 +460,7 @@ Partial Public Class frmMain
         If txtGetMultiFolderPath.Text.Trim = "" Then Exit Sub
         pathInTextbox = txtGetMultiFolderPath.Text.Trim
 
-        Dim arrDelStr As String = ""
+        Dim itemFolderName As String = ""
         Dim subDirs = ""
         Dim sorDir = ""
 
@@ -478,15 +478,15 @@ Partial Public Class frmMain
             For Each foundsorDir As String In System.IO.Directory.GetDirectories(item)
                 sorDir = foundsorDir
                 ' get the item folder name from the directory path
-                SubjectLineList = sorDir.Split(Path.DirectorySeparatorChar)
+                pathParts = sorDir.Split(Path.DirectorySeparatorChar)
                 ' The second-to-last path segment is the item folder that holds this bank, e.g.
                 ' "C:\in\Chair\scriptbank" gives "Chair", which names the item's folder in the
                 ' staging area.
-                arrDelStr = SubjectLineList(SubjectLineList.Length - 2)
+                itemFolderName = pathParts(pathParts.Length - 2)
 
                 'if this folder not yet exists
-                If My.Computer.FileSystem.DirectoryExists(arrDelStr) = False Then
-                    My.Computer.FileSystem.CreateDirectory(arrDelStr)
+                If My.Computer.FileSystem.DirectoryExists(itemFolderName) = False Then
+                    My.Computer.FileSystem.CreateDirectory(itemFolderName)
                 End If
 
 
@@ -498,14 +498,14 @@ Partial Public Class frmMain
                 ' ready\Chair\entitybank.
                 Select Case drInfo.Name
                     Case "audiobank"
-                        newplace = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name + "\" + txtUserName.Text.Trim
+                        newplace = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + itemFolderName + "\" + drInfo.Name + "\" + txtUserName.Text.Trim
                     Case "entitybank"
-                        newplace = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name
+                        newplace = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + itemFolderName + "\" + drInfo.Name
                     Case "effectbank"
-                        newplace = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name + "\" + txtUserName.Text.Trim
+                        newplace = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + itemFolderName + "\" + drInfo.Name + "\" + txtUserName.Text.Trim
                     Case "scriptbank"
-                        newplace = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name + "\" + txtUserName.Text.Trim
-                        buchOfDirsScriptPath = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + arrDelStr + "\" + drInfo.Name + "\" + txtUserName.Text.Trim + "\" + drInfo.Name
+                        newplace = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + itemFolderName + "\" + drInfo.Name + "\" + txtUserName.Text.Trim
+                        bunchOfDirsScriptPath = My.Computer.FileSystem.SpecialDirectories.Desktop + "\Store items ready\" + itemFolderName + "\" + drInfo.Name + "\" + txtUserName.Text.Trim + "\" + drInfo.Name
                     Case Else
                         ' A subfolder that is none of the banks is neither listed nor copied.
                         Continue For
@@ -561,19 +561,19 @@ Partial Public Class frmMain
         Dim zipResult As String = ""
         Dim sorResult1 As String
         Dim zipResult1 As String
-        Dim SubjectLineList As String()
+        Dim pathParts As String()
         Try
 
             ' ListBox1 holds the item folders of the chosen source, so these archives are built
             ' from the source, not from the copies under Store items ready.
             For Each itString In ListBox1.Items
                 sorResult = itString
-                SubjectLineList = itString.Split(Path.DirectorySeparatorChar)
+                pathParts = itString.Split(Path.DirectorySeparatorChar)
                 ' The folder name and the zip name both come from the last path segment, and the
                 ' archive is written beside the item folder, e.g. C:\in\Chair becomes
                 ' C:\in\Chair.zip.
-                sorResult1 = SubjectLineList(SubjectLineList.Length - 1)
-                zipResult1 = SubjectLineList(SubjectLineList.Length - 1)
+                sorResult1 = pathParts(pathParts.Length - 1)
+                zipResult1 = pathParts(pathParts.Length - 1)
                 sorResult = sorResult.Remove(Len(sorResult) - Len(sorResult1), Len(sorResult1))
                 ' trim ended "\" sign
                 sorResult = sorResult.Remove(Len(sorResult) - 1, 1)
@@ -615,8 +615,8 @@ Partial Public Class frmMain
             ' create thumbs and 1000 x 563 px pictures
             Dim newPlace1 As String
             Dim newPlace2 As String
-            Dim arrSub As String
-            Dim SubjectLineList() As String
+            Dim subDirName As String
+            Dim pathParts() As String
             ' A failure stops the remaining folders but does not skip the cursor reset below.
             Try
                 For Each subDir As String In System.IO.Directory.GetDirectories(folderName)
@@ -627,14 +627,14 @@ Partial Public Class frmMain
                         ' other than the two outputs, are used.
                         If subDirFile.EndsWith(".jpg") And Not subDirFile.EndsWith("_150x150.jpg") And Not subDirFile.EndsWith("_1000x563.jpg") Then
                             ' get folder name
-                            SubjectLineList = subDirFile.Split(Path.DirectorySeparatorChar)
-                            arrSub = SubjectLineList(SubjectLineList.Length - 2)
+                            pathParts = subDirFile.Split(Path.DirectorySeparatorChar)
+                            subDirName = pathParts(pathParts.Length - 2)
                             lbBunchPics.Items.Add(subDirFile)
                             ' Both outputs are named after the subfolder, e.g. C:\pics\Chair\a.jpg
                             ' gives Chair_150x150.jpg and Chair_1000x563.jpg beside it, so with
                             ' several pictures in one folder the last one wins.
-                            newPlace1 = subDir & Path.DirectorySeparatorChar & arrSub & "_150x150.jpg"
-                            newPlace2 = subDir & Path.DirectorySeparatorChar & arrSub & "_1000x563.jpg"
+                            newPlace1 = subDir & Path.DirectorySeparatorChar & subDirName & "_150x150.jpg"
+                            newPlace2 = subDir & Path.DirectorySeparatorChar & subDirName & "_1000x563.jpg"
                             ' This box appears once per picture and waits for the user before
                             ' resizing.
                             MsgBox(newPlace1 + " - " + newPlace2)

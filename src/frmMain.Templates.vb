@@ -285,26 +285,26 @@ Partial Public Class frmMain
     Private Sub modifyFPE(strDesc As String, strTexture As String, strX_search As String)
 
         Dim fpeFile As String
-        Dim foundFiles As Integer
-        Dim stringTarget As String
-        Dim stringTaregtn As String
+        Dim foundIndex As Integer
+        Dim sourceFile As String
+        Dim destinationFile As String
         Dim ext As String
         Dim ddsFile As String
         Dim XFile As String
-        Dim multitexfile As String
+        Dim textureFile As String
 
         ' Nothing happens until a folder has been chosen. The files are read from the folder in
         ' this text box, whatever folder another button chose since.
         If txtGetFolderPath.TextLength > 0 Then
             folderName = txtGetFolderPath.Text.Trim
 
-            stringTarget = ""
-            stringTaregtn = ""
+            sourceFile = ""
+            destinationFile = ""
             ddsFile = ""
             fpeFile = ""
             ext = ""
             XFile = ""
-            multitexfile = ""
+            textureFile = ""
 
             Try
 
@@ -331,11 +331,11 @@ Partial Public Class frmMain
                         ddsFile = My.Computer.FileSystem.GetName(File)
 
                         ' Only a texture whose name ends in "_D" (case-sensitive) is used. With
-                        ' several, the last one listed wins. With none, multitexfile stays empty
+                        ' several, the last one listed wins. With none, textureFile stays empty
                         ' and the template's texture entry is replaced by an empty string.
                         If Path.GetFileNameWithoutExtension(ddsFile).EndsWith("_D") Then
 
-                            multitexfile = ddsFile
+                            textureFile = ddsFile
                         End If
 
 
@@ -352,10 +352,10 @@ Partial Public Class frmMain
                     ' Find returns the first whole-word match, or -1 when there is none. Each match
                     ' is selected before SelectedText is assigned (Mono's Find does not select it),
                     ' so only that match is replaced and later copies of the key stay as they were.
-                    foundFiles = RichTextBox1.Find(strDesc, startIndex, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
+                    foundIndex = RichTextBox1.Find(strDesc, startIndex, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
 
                     'Handle wrong input in search text
-                    If foundFiles = -1 Then
+                    If foundIndex = -1 Then
                         MsgBox("Text not found")
                         ' This not-found case and a failure below leave the method, so the move
                         ' loop is skipped. The other not-found cases just warn, and the files are
@@ -365,63 +365,63 @@ Partial Public Class frmMain
                         ' Cuts the four-character ".fpe", so "chair.fpe" becomes "chair". If the
                         ' folder held no .fpe file, fpeFile is empty, Remove throws, and the Catch
                         ' shows the wrong-folder message and moves nothing.
-                        RichTextBox1.Select(foundFiles, strDesc.Length)
+                        RichTextBox1.Select(foundIndex, strDesc.Length)
                         RichTextBox1.SelectedText = fpeFile.Remove(fpeFile.Length - 4, 4)
                     End If
 
                     'Replace the Xfile and rename the folders file.
                     Dim startIndex2 As Integer = 0
-                    Dim foundFiles2 As Integer = RichTextBox1.Find(strX_search, startIndex2, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
+                    Dim foundIndex2 As Integer = RichTextBox1.Find(strX_search, startIndex2, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
 
                     'Handle wrong input in search text
-                    If foundFiles2 = -1 Then
+                    If foundIndex2 = -1 Then
                         MsgBox("Text not found")
 
                     Else
-                        RichTextBox1.Select(foundFiles2, strX_search.Length)
+                        RichTextBox1.Select(foundIndex2, strX_search.Length)
                         RichTextBox1.SelectedText = XFile
                     End If
 
 
                     'Replace the Texture file 
                     Dim startIndex3 As Integer = 0
-                    Dim foundFiles3 As Integer = RichTextBox1.Find(strTexture, startIndex3, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
+                    Dim foundIndex3 As Integer = RichTextBox1.Find(strTexture, startIndex3, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
 
                     'Handle wrong input in search text
-                    If foundFiles3 = -1 Then
+                    If foundIndex3 = -1 Then
                         MsgBox("Text1 not found")
                     Else
-                        RichTextBox1.Select(foundFiles3, strTexture.Length)
-                        RichTextBox1.SelectedText = multitexfile
+                        RichTextBox1.Select(foundIndex3, strTexture.Length)
+                        RichTextBox1.SelectedText = textureFile
                     End If
                 Else
                     'there is no dds file due to a multitex file
                     Dim startIndex As Integer = 0
-                    foundFiles = RichTextBox1.Find(strDesc, startIndex, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
+                    foundIndex = RichTextBox1.Find(strDesc, startIndex, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
 
                     'Handle wrong input in search text
-                    If foundFiles = -1 Then
+                    If foundIndex = -1 Then
                         MsgBox("Text not found")
 
                     Else
                         'Replace by the new file names.
-                        RichTextBox1.Select(foundFiles, strDesc.Length)
+                        RichTextBox1.Select(foundIndex, strDesc.Length)
                         RichTextBox1.SelectedText = fpeFile.Remove(fpeFile.Length - 4, 4)
 
                     End If
 
                     'Replace the Xfile and rename the folders file.
                     Dim startIndex2 As Integer = 0
-                    Dim foundFiles2 As Integer = RichTextBox1.Find(strX_search, startIndex2, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
+                    Dim foundIndex2 As Integer = RichTextBox1.Find(strX_search, startIndex2, RichTextBox1.Text.Length, RichTextBoxFinds.WholeWord)
 
                     'Handle wrong input in search text
-                    If foundFiles2 = -1 Then
+                    If foundIndex2 = -1 Then
                         MsgBox("Text not found")
 
                     Else
                         ' The multitexture template takes the model name without its ".x", while
                         ' the other branch writes the full file name.
-                        RichTextBox1.Select(foundFiles2, strX_search.Length)
+                        RichTextBox1.Select(foundIndex2, strX_search.Length)
                         RichTextBox1.SelectedText = XFile.Remove(XFile.Length - 2, 2)
                     End If
 
@@ -437,23 +437,23 @@ Partial Public Class frmMain
             For Each File As String In My.Computer.FileSystem.GetFiles(folderName)
 
                 ext = Path.GetExtension(File)
-                stringTarget = folderName & "\" & Path.GetFileName(File)
+                sourceFile = folderName & "\" & Path.GetFileName(File)
 
                 ' The destination is an "entitybank" subfolder inside the chosen folder, keeping
                 ' the same file name.
-                stringTaregtn = folderName & "\entitybank\" & Path.GetFileName(File)
+                destinationFile = folderName & "\entitybank\" & Path.GetFileName(File)
 
                 If LCase(ext) = ".fpe" Then
-                    My.Computer.FileSystem.MoveFile(stringTarget, stringTaregtn)
+                    My.Computer.FileSystem.MoveFile(sourceFile, destinationFile)
 
                 ElseIf LCase(ext) = ".x" Then 'note: "FindFiles" does not seem to support searches with wildcards in the extension.
-                    My.Computer.FileSystem.MoveFile(stringTarget, stringTaregtn)
+                    My.Computer.FileSystem.MoveFile(sourceFile, destinationFile)
 
                 ElseIf LCase(ext) = ".dds" Then
-                    My.Computer.FileSystem.MoveFile(stringTarget, stringTaregtn)
+                    My.Computer.FileSystem.MoveFile(sourceFile, destinationFile)
 
                 ElseIf LCase(ext) = ".bmp" Then
-                    My.Computer.FileSystem.MoveFile(stringTarget, stringTaregtn)
+                    My.Computer.FileSystem.MoveFile(sourceFile, destinationFile)
                 ElseIf (LCase(ext) = ".bin" Or LCase(ext) = ".dbo") AndAlso ChbDeleteBinDBO.Checked = True Then
                     ' Runs only when the checkbox is ticked. The .bin and .dbo files go to the
                     ' Recycle Bin through the system dialogs instead of being deleted outright; a
